@@ -87,6 +87,10 @@ Module SE10
 	''' </summary>
 	Public Komoku(21, 10) As String
 	Public KomokuMax As Short
+	''' <summary>
+	''' MDIForm1_Activated sets it to 2 once the data is loaded and the menu is named.
+	''' </summary>
+	Public Startbigin As Short
 	Public Declare Function WinHelp Lib "user32" Alias "WinHelpA" (ByVal hWnd As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
 	'構造体あり
 	Public Structure MULTIKEYHELP
@@ -164,15 +168,15 @@ ErrorHandler:
         Dim i As Integer
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 		QCheck = False
-		VW = Form72A.DefInstance.Width
+		VW = Form43b.DefInstance.Width
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
         Dim Spath As String = Form72.DefInstance.OpenFileDialog1.FileName
         Dim filename = System.IO.Path.GetFileName(Spath)
 
-        ' With no file chosen, the message is shown and Form72A is left unchanged.
+        ' With no file chosen, the message is shown and Form43b is left unchanged.
         If Spath <> "" Then
-            Form72A.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Spath)
+            Form43b.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Spath)
         Else
             System.Windows.Forms.Cursor.Current = Cursors.Default
             MessageBox.Show("画像ファイルがロードできません", Spath, MessageBoxButtons.OK)
@@ -180,31 +184,114 @@ ErrorHandler:
         End If
         ' When OverUpCheck is set, the image is loaded but the window is not resized.
         If OverUpCheck = False Then
-            If Form72A.DefInstance.Visible Then
-                VIW = Form72A.DefInstance.Image1.Image.Width
-                VH = Form72A.DefInstance.Image1.Image.Height
-                Form72A.DefInstance.Image1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form43b.DefInstance.Visible Then
+                VIW = Form43b.DefInstance.Image1.Image.Width
+                VH = Form43b.DefInstance.Image1.Image.Height
+                Form43b.DefInstance.Image1.SizeMode = PictureBoxSizeMode.Zoom
                 ' A visible window keeps its width and takes the image's aspect ratio. Example:
                 ' width 800 with a 1600×1200 image gives height 600. A newly shown window is set
                 ' to the image size plus 16 by 39 for its border.
-                Form72A.DefInstance.Width = VW
-                Form72A.DefInstance.Height = VW * VH / VIW
-                Form72A.DefInstance.Show()
+                Form43b.DefInstance.Width = VW
+                Form43b.DefInstance.Height = VW * VH / VIW
+                Form43b.DefInstance.Show()
             Else
-                Form72A.DefInstance.Show()
-                Form72A.DefInstance.Width = Form72A.DefInstance.Image1.Image.Width + 16
-                Form72A.DefInstance.Height = Form72A.DefInstance.Image1.Image.Height + 39
+                Form43b.DefInstance.Show()
+                Form43b.DefInstance.Width = Form43b.DefInstance.Image1.Image.Width + 16
+                Form43b.DefInstance.Height = Form43b.DefInstance.Image1.Image.Height + 39
             End If
-            Form72A.DefInstance.Image1.Left = 0
-            Form72A.DefInstance.Image1.Top = 0
+            Form43b.DefInstance.Image1.Left = 0
+            Form43b.DefInstance.Image1.Top = 0
             pintDownX = 0
             pintDownY = 0
             System.Windows.Forms.Cursor.Current = Cursors.Default
             ' Zoom percentage = box width / image width. Example: 800 / 1600 gives 50.
-            KEKEKE = 100 * Form72A.DefInstance.Image1.Width / Form72A.DefInstance.Image1.Image.Width
-            Form72A.DefInstance.Text = filename & " " & Str(Form72A.DefInstance.Image1.Image.Width) & "×" & Str(Form72A.DefInstance.Image1.Image.Height) & " 　　" & KEKEKE & "%"
-            Form72A.DefInstance.Focus()
+            KEKEKE = 100 * Form43b.DefInstance.Image1.Width / Form43b.DefInstance.Image1.Image.Width
+            Form43b.DefInstance.Text = filename & " " & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " 　　" & KEKEKE & "%"
+            Form43b.DefInstance.Focus()
         End If
+	End Sub
+
+
+	'KOMOKU.TXT
+	''' <summary>
+	''' Reads KOMOKU.TXT under SPRP: records of feature k, value n and text, giving Komoku(k, n).
+	''' GSB11(k) becomes the highest n from 1 to 8, the number of choice buttons.
+	''' </summary>
+	Public Sub main2()
+		Dim k, n As Short
+		Dim Ktext As String
+		Dim filenum As Integer
+		For k = 0 To 21
+			For n = 0 To 10
+				Komoku(k, n) = ""
+			Next n
+		Next k
+		For k = 0 To 20
+			GSB11(k) = 0
+		Next k
+		Try
+			filenum = FreeFile()
+			FileOpen(filenum, SPRP & "KOMOKU.TXT", OpenMode.Input)
+			While Not EOF(filenum)
+				Input(filenum, k)
+				Input(filenum, n)
+				Input(filenum, Ktext)
+				Komoku(k, n) = Ktext
+				If n >= 1 And n <= 8 And k <= 20 Then
+					If n > GSB11(k) Then GSB11(k) = n
+				End If
+			End While
+			FileClose(filenum)
+		Catch ex As Exception
+			FileClose()
+			Select Case Err.Number
+				Case 53  '53=ファイルがない
+					MessageBox.Show("項目ファイル（KOMOKU.TXT）がみつかりません", "エラーメッセージ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+				Case Else
+					MessageBox.Show("エラー番号" & Str(Err.Number) & "のエラーです", "エラーメッセージ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+			End Select
+		End Try
+	End Sub
+
+	'CALL BY MENU 71
+	''' <summary>
+	''' Loads the data file chosen in Form73 as MAIN loads SEDAT.TXT. Pictures, options and
+	''' synonyms then come from its folder. Errors reach MENU71_Click.
+	''' </summary>
+	Public Sub F73DB()
+		Dim kamei, k As Short
+		Dim filenum As Integer
+		Dim Fpath As String
+		SprDat1 = Form73.DefInstance.OpenFileDialog1.FileName
+		Fpath = System.IO.Path.GetDirectoryName(SprDat1) & System.IO.Path.DirectorySeparatorChar
+		SPRP = Fpath
+		filenum = FreeFile()
+		FileOpen(filenum, SprDat1, OpenMode.Input)
+		Try
+			kamei = 1
+			While Not EOF(filenum)
+				Input(filenum, SD1(kamei))
+				Input(filenum, SD3(kamei))
+				Input(filenum, SD4(kamei))
+				kamei = kamei + 1
+			End While
+			Dmax = kamei - 1
+		Finally
+			FileClose(filenum)
+		End Try
+		main2()
+		main3()
+		main4()
+		' main3 takes SPRP from the command line when the program was started with one.
+		SPRP = Fpath
+		SHOKI()
+		MDIForm1.DefInstance.Text = Komoku(12, 0)
+		Dim M() As MenuItem = {MDIForm1.DefInstance.MENU11, MDIForm1.DefInstance.MENU12, MDIForm1.DefInstance.MENU13, MDIForm1.DefInstance.MENU14, MDIForm1.DefInstance.MENU15, MDIForm1.DefInstance.MENU16, MDIForm1.DefInstance.Menu17, MDIForm1.DefInstance.Menu18, MDIForm1.DefInstance.Menu19, MDIForm1.DefInstance.Menu1a}
+		For k = 1 To 10
+			M(k - 1).Text = Komoku(k, 0) & "(&" & Chr(64 + k) & ")"
+			M(k - 1).Visible = (k <= KomokuMax)
+			M(k - 1).Checked = Chk(k)
+		Next k
 	End Sub
 
 
@@ -988,6 +1075,7 @@ ErrorHandler:
         PLTok = 100
         PTTok = 30
         PXTok = 1
+        PXIM = 1
         Che01 = True
         Che02 = True
         Che03 = True
