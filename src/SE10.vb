@@ -1273,8 +1273,9 @@ ErrorHandler:
         Form42PB.DefInstance.Image1.Width = Form42.DefInstance.Image1.Width * IXS1 * PXIM
         Form42PB.DefInstance.Image1.Height = Form42.DefInstance.Image1.Height * IXS1 * PXIM
 		Form42PB.DefInstance.Image1.Image = Form42.DefInstance.Image1.Image
-		' The second image is placed only when Form42 and Form43 show the same title.
-		If Form42.DefInstance.Text = Form43.DefInstance.Text Then
+		' The second image is placed only when Form43 shows the close-up of the same species, its
+		' title starting with the name.
+		If Left(Form43.DefInstance.Text, Len(Tname) + 1) = Tname & " " Then
 			Form42PB.DefInstance.Image2.Left = IYP1
 			Form42PB.DefInstance.Image2.Top = IYP2
 			Form42PB.DefInstance.Image2.Width = Form43.DefInstance.Image1.Width * IYS1 * PXIM
