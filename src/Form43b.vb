@@ -82,7 +82,7 @@ Friend Class Form43b
 		End If
 		
 		pw = 100 * Form43b.DefInstance.Image1.Width / Form43b.DefInstance.Image1.Image.Width
-		Form43b.DefInstance.Text = Tname & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " " & "　　" & pw & "%"
+		Form43b.DefInstance.Text = System.IO.Path.GetFileName(Form72.DefInstance.OpenFileDialog1.FileName) & " " & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " " & "　　" & pw & "%"
 	End Sub
 	
 	Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
@@ -179,7 +179,7 @@ Friend Class Form43b
 		
 		Dim pw As Integer
 		pw = 100 * Form43b.DefInstance.Image1.Width / Form43b.DefInstance.Image1.Image.Width
-		Form43b.DefInstance.Text = Tname & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " " & "　　" & pw & "%"
+		Form43b.DefInstance.Text = System.IO.Path.GetFileName(Form72.DefInstance.OpenFileDialog1.FileName) & " " & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " " & "　　" & pw & "%"
 	End Sub
 	
 	Private Sub Image1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Image1.MouseUp

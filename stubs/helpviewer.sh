@@ -4,6 +4,7 @@
 # else standard output).
 f=$(printf '%s' "$1" | sed 's|^file://||')
 if command -v xmessage >/dev/null 2>&1 && [ -n "$DISPLAY" ]; then
-  exec xmessage -title "$f" -file "$f"
+  LANG=C.UTF-8 exec xmessage -title "$f" -xrm '*international: true' \
+    -xrm '*fontSet: -*-*-medium-r-normal--14-*-*-*-*-*-*-*,*' -file "$f"
 fi
 cat "$f"

@@ -32,5 +32,9 @@ Public Class OptionTests
 		Assert.Equal(600, v.Image1.Image.Width)
 		Assert.Equal(New Drawing.Size(600 + 16, 300 + 39), v.Size)
 		Assert.StartsWith("S1.GIF  600× 300", v.Text)
+		' One wheel notch widens the window by a tenth; the title keeps the file name.
+		GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.Image1, New Object() {New MouseEventArgs(MouseButtons.None, 0, 10, 10, 120)})
+		Assert.Equal(CInt(616 * 1.1F), v.Width)
+		Assert.Matches("^S1\.GIF  600× 300 　　1[01][0-9]%$", v.Text)
 	End Sub
 End Class
