@@ -29,6 +29,9 @@ Public Class NameTests
 		Assert.Equal(New String() {"アカタテハ", "アゲハ", "キチョウ", "クロアゲハ", "ツマグロヒョウモン", "モンシロチョウ"}, Rows(f.List1))
 		Assert.StartsWith(" 1    アカタテハ", CStr(f.List1.Items(0)))
 		Assert.Equal("  以上  6 種 です", f.Label2.Text)
+		f.List1.SelectedIndex = 4
+		ClickOn(f.List1, "OnDoubleClick")
+		Assert.Equal("ツマグロヒョウモン (タテハチョウ)科", Form42.DefInstance.Text)
 		MDIForm1.DefInstance.MENU61_Click(Nothing, EventArgs.Empty)
 		Assert.Equal("モンシロチョウ", Rows(f.List1)(0))
 	End Sub

@@ -21,6 +21,9 @@ Public Class SearchTests
 		Assert.Equal("春", Form41.DefInstance.Label35.Text)
 		Assert.Equal("翅の色", Form41.DefInstance.Command1.Text)
 		Assert.False(Form41.DefInstance.Command6.Visible)
+		Form41.DefInstance.List1.SelectedIndex = 1
+		ClickOn(Form41.DefInstance.List1, "OnDoubleClick")
+		Assert.Equal("アゲハ (アゲハチョウ)科", Form42.DefInstance.Text)
 		' 秋 is outside アゲハ's set.
 		Search("20003", Sub(m, e) m.MENU41_Click(m.MENU41, e))
 		Assert.Equal(New String() {"キチョウ"}, Rows(Form41.DefInstance.List1))
