@@ -26,6 +26,12 @@ Public Class GraphicTests
 		Assert.Equal(New String() {"* アゲハ (アゲハチョウ)", "  クロアゲハ (アゲハチョウ)", ""}, Names())
 		Assert.StartsWith("ファジィー図示検索", Form45.DefInstance.Text)
 		Assert.True(Form45.DefInstance.Button1.Visible)
+		' Button1 runs the fuzzy search again with Form41's levels: the defaults 5 and 3.
+		Form41.DefInstance.ComboBox1.SelectedIndex = 12
+		Form45.DefInstance.Button1.PerformClick()
+		Assert.Equal(New String() {"86", "14"}, New String() {Form45.DefInstance.Label4.Text, Form45.DefInstance.Label5.Text})
+		Assert.StartsWith("ファジィー図示検索", Form45.DefInstance.Text)
+		Form41.DefInstance.ComboBox1.SelectedIndex = -1
 	End Sub
 
 	<Fact>
