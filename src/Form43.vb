@@ -120,6 +120,7 @@ Friend Class Form43
 	Private Sub Image1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Image1.MouseWheel
 		Dim r As Single
 		Dim x, y As Single
+		Dim p As Point = Form43.DefInstance.Image1.PointToScreen(e.Location)
 		
 		
 		' One notch is ±10%. A Delta of zero counts as zoom out.
@@ -128,8 +129,8 @@ Friend Class Form43
 		Else
 			r = 0.9
 		End If
-		x = e.X - Form43.DefInstance.Left
-		y = e.Y - Form43.DefInstance.Top
+		x = p.X - Form43.DefInstance.Left
+		y = p.Y - Form43.DefInstance.Top
 		
 		' At the largest window width, wheel-up scales the picture instead of the window.
 		If Form43.DefInstance.Width = SystemInformation.MaxWindowTrackSize.Width Then
@@ -160,8 +161,8 @@ Friend Class Form43
 			Form43.DefInstance.Width = Form43.DefInstance.Width * r
 			Form43.DefInstance.Height = Form43.DefInstance.Height * r
 			
-			Form43.DefInstance.Left = e.X - (x * r)
-			Form43.DefInstance.Top = e.Y - (y * r)
+			Form43.DefInstance.Left = p.X - (x * r)
+			Form43.DefInstance.Top = p.Y - (y * r)
 			
 		Else
 			Form43.DefInstance.Image1.Width = Form43.DefInstance.Image1.Width * r

@@ -122,8 +122,9 @@ Friend Class Form43R
         Else
             RB = 0.9
         End If
-        Dim OHx As Single = e.X - DefInstance.Left
-        Dim OHy As Single = e.Y - DefInstance.Top
+        Dim P As Point = DefInstance.Image1.PointToScreen(e.Location)
+        Dim OHx As Single = P.X - DefInstance.Left
+        Dim OHy As Single = P.Y - DefInstance.Top
         'フォームが最大ならば倍率を制限
         If DefInstance.Width = SystemInformation.MaxWindowTrackSize.Width Then
             If e.Delta > 0 Then
@@ -152,8 +153,8 @@ Friend Class Form43R
             ' An Integer size times a Single is rounded back to Integer, so 800 × 1.1 = 880.
             DefInstance.Height = DefInstance.Height * RB
             'フォームの表示位置を調整します
-            DefInstance.Left = e.X - (OHx * RB)
-            DefInstance.Top = e.Y - (OHy * RB)
+            DefInstance.Left = P.X - (OHx * RB)
+            DefInstance.Top = P.Y - (OHy * RB)
         Else
             '上限を超えて画像を拡大するためピクチャーボックスを大きくする
             DefInstance.Image1.Width = DefInstance.Image1.Width * RB

@@ -119,6 +119,7 @@ Friend Class Form43b
 	Private Sub Image1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Image1.MouseWheel
 		Dim r As Single
 		Dim x, y As Single
+		Dim p As Point = Form43b.DefInstance.Image1.PointToScreen(e.Location)
 		
 		
 		' Each notch scales by 10%. A zero or negative Delta shrinks.
@@ -127,8 +128,8 @@ Friend Class Form43b
 		Else
 			r = 0.9
 		End If
-		x = e.X - Form43b.DefInstance.Left
-		y = e.Y - Form43b.DefInstance.Top
+		x = p.X - Form43b.DefInstance.Left
+		y = p.Y - Form43b.DefInstance.Top
 		
 		' At the largest window width, zooming in switches to scaling the picture inside the
 		' window.
@@ -160,8 +161,8 @@ Friend Class Form43b
 			Form43b.DefInstance.Width = Form43b.DefInstance.Width * r
 			Form43b.DefInstance.Height = Form43b.DefInstance.Height * r
 			
-			Form43b.DefInstance.Left = e.X - (x * r)
-			Form43b.DefInstance.Top = e.Y - (y * r)
+			Form43b.DefInstance.Left = p.X - (x * r)
+			Form43b.DefInstance.Top = p.Y - (y * r)
 			
 		Else
 			Form43b.DefInstance.Image1.Width = Form43b.DefInstance.Image1.Width * r

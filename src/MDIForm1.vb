@@ -66,8 +66,8 @@ Friend Class MDIForm1
 
     ''' <summary>
     ''' Activated fires every time the window gains focus, not just once. Startbigin keeps the setup
-    ''' below from running more than once. It is set to 2 only after the menu captions are done, so
-    ''' setup that stops early is attempted again on the next activation.
+    ''' below from running more than once. A step that raises an error is skipped and setup carries
+    ''' on, so Startbigin is set to 2 after the menu captions.
     ''' </summary>
     Private Sub MDIForm1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 1:      On Error GoTo 2
@@ -207,7 +207,7 @@ Friend Class MDIForm1
 120:     End Select
 121:         Startbigin = 2
 122:     Exit Sub
-2:      Resume
+2:      Resume Next
 
     End Sub
 
@@ -1394,18 +1394,19 @@ Friend Class MDIForm1
      End Sub
     ''' <summary>
     ''' Clears the search conditions. The confirmation is shown first. The block under OK then
-    ''' resets TR and Chk, clears the check marks on the ten category menu items and closes Form41.
+    ''' resets GB2, the option weights, TR and Chk, clears the check marks on the ten category menu
+    ''' items and closes Form41.
     ''' </summary>
     Public Sub MENU4A_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU4A.Click
         Dim i, j As Short
-        ' The answer is kept in Res and tested only around the TR and Chk block below.
+        ' Cancel leaves every condition as it was.
         Dim Res As DialogResult = MessageBox.Show("      検索条件を初期化します", "検索条件解除", MessageBoxButtons.OKCancel)
+356:     If Res = System.Windows.Forms.DialogResult.OK Then
 347:     GB2 = 0
 349:     For i = 1 To Dmax
 351:         SDop5(i) = 0
 353:         SDop6(i) = 0
 355:     Next i
-356:     If Res = System.Windows.Forms.DialogResult.OK Then
 
 357:         TR = "00000000000000000000"
 358:         For j = 1 To 20

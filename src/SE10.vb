@@ -176,7 +176,9 @@ ErrorHandler:
 
         ' With no file chosen, the message is shown and Form43b is left unchanged.
         If Spath <> "" Then
+            Dim Oimage As System.Drawing.Image = Form43b.DefInstance.Image1.Image
             Form43b.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Spath)
+            If Not Oimage Is Nothing Then Oimage.Dispose()
         Else
             System.Windows.Forms.Cursor.Current = Cursors.Default
             MessageBox.Show("画像ファイルがロードできません", Spath, MessageBoxButtons.OK)
@@ -412,7 +414,7 @@ ntifn51:
 		Dim Ksub1 As Short
 		Dim KSB1 As String
 		Dim KSB2 As String
-		Dim KSB3 As Short
+		Dim KSB3 As Integer
         Dim I1 As Short
         Dim I2, I3, ZKAKU As Short
 		For i = 1 To Dmax

@@ -32,9 +32,13 @@ Public Class OptionTests
 		Assert.Equal(600, v.Image1.Image.Width)
 		Assert.Equal(New Drawing.Size(600 + 16, 300 + 39), v.Size)
 		Assert.StartsWith("S1.GIF  600× 300", v.Text)
-		' One wheel notch widens the window by a tenth; the title keeps the file name.
-		GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.Image1, New Object() {New MouseEventArgs(MouseButtons.None, 0, 10, 10, 120)})
+		' One wheel notch widens the window by a tenth around the cursor, so the window moves up and
+		' left; the title keeps the file name.
+		v.Location = New Drawing.Point(200, 150)
+		ClickOn(v.Image1, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, 120))
 		Assert.Equal(CInt(616 * 1.1F), v.Width)
+		Assert.InRange(v.Left, 170, 199)
+		Assert.InRange(v.Top, 120, 149)
 		Assert.Matches("^S1\.GIF  600× 300 　　1[01][0-9]%$", v.Text)
 	End Sub
 End Class

@@ -82,6 +82,23 @@ Public Class SearchTests
 	End Sub
 
 	<Fact>
+	Public Sub WeightsOfSeveralHundredRowsAddUpPastAShort()
+		' 400 records at level 7 weigh 88 each, 35200 in all: every row is 0%.
+		Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "se400")
+		IO.Directory.CreateDirectory(d)
+		IO.File.Copy(IO.Path.Combine(DataDir, "KOMOKU.TXT"), IO.Path.Combine(d, "KOMOKU.TXT"), True)
+		Dim n = Enumerable.Range(1, 400)
+		IO.File.WriteAllLines(IO.Path.Combine(d, "SEDAT.TXT"), n.Select(Function(i) """N" & i & """,""11111111110000000000000000000"",""F"""))
+		IO.File.WriteAllLines(IO.Path.Combine(d, "seoption.txt"), n.Select(Function(i) """N" & i & """,""0"",7"))
+		LoadData(d)
+		TR = New String("0"c, 20)
+		MDIForm1.DefInstance.MENU43_Click(Nothing, EventArgs.Empty)
+		Dim r = Form41.DefInstance.List1.Items.Cast(Of String).ToArray()
+		Assert.Equal(400, r.Length)
+		Assert.Equal("0", Mid(r(399), 46))
+	End Sub
+
+	<Fact>
 	Public Sub FeatureButtonOfForm41ChoosesAndRunsTheSameSearchAgain()
 		Search("2", Sub(m, e) m.MENU41_Click(m.MENU41, e))
 		Form41.DefInstance.Command5.PerformClick()
@@ -122,6 +139,7 @@ Public Class SearchTests
 		MDIForm1.DefInstance.MENU11.Checked = True
 		Assert.Equal("検索条件解除", Answer(Sub() MDIForm1.DefInstance.MENU4A_Click(Nothing, EventArgs.Empty), DialogResult.Cancel))
 		Assert.Equal("2", Left(TR, 1))
+		Assert.Equal(32S, SDop5(1))
 		Answer(Sub() MDIForm1.DefInstance.MENU62_Click(Nothing, EventArgs.Empty))
 		Assert.Equal(New String("0"c, 20), TR)
 		Assert.False(MDIForm1.DefInstance.MENU11.Checked)

@@ -33,6 +33,11 @@ Public Class SpeciesTests
 		Assert.Equal(400, q.Image1.Image.Width)
 		Assert.InRange(q.Image1.Height * 400 - q.Image1.Width * 300, -400, 400)
 		Assert.StartsWith("アゲハ 400× 300", q.Text)
+		' A wheel notch zooms around the cursor.
+		q.Location = New Drawing.Point(200, 150)
+		ClickOn(q.Image1, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, 120))
+		Assert.InRange(q.Left, 170, 199)
+		Assert.InRange(q.Top, 120, 149)
 		Assert.Equal("ＵＰ画像", Answer(Sub() Qpic("ギフチョウ")))
 	End Sub
 

@@ -53,10 +53,10 @@ Module TestSupport
 	End Function
 
 	''' <summary>
-	''' Raises a control's Click (or DoubleClick) as the mouse does.
+	''' Raises a control's Click (or DoubleClick, or MouseWheel with its args) as the mouse does.
 	''' </summary>
-	Public Sub ClickOn(ByVal c As Control, Optional ByVal ev As String = "OnClick")
-		GetType(Control).GetMethod(ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+	Public Sub ClickOn(ByVal c As Control, Optional ByVal ev As String = "OnClick", Optional ByVal args As EventArgs = Nothing)
+		GetType(Control).GetMethod(ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {If(args, EventArgs.Empty)})
 	End Sub
 
 	Public Function Rows(ByVal l As ListBox) As String()
