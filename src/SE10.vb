@@ -163,13 +163,10 @@ ErrorHandler:
 		Dim VW As Integer
 		Dim VH As Integer
 		Dim VIW As Integer
-		Dim VL As String
-		Dim KEKEKE As Integer
-        Dim i As Integer
+		Dim Zoom As Integer
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 		QCheck = False
 		VW = Form43b.DefInstance.Width
-        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
         Dim Spath As String = Form72.DefInstance.OpenFileDialog1.FileName
         Dim filename = System.IO.Path.GetFileName(Spath)
@@ -207,8 +204,8 @@ ErrorHandler:
             pintDownY = 0
             System.Windows.Forms.Cursor.Current = Cursors.Default
             ' Zoom percentage = box width / image width. Example: 800 / 1600 gives 50.
-            KEKEKE = 100 * Form43b.DefInstance.Image1.Width / Form43b.DefInstance.Image1.Image.Width
-            Form43b.DefInstance.Text = filename & " " & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " 　　" & KEKEKE & "%"
+            Zoom = 100 * Form43b.DefInstance.Image1.Width / Form43b.DefInstance.Image1.Image.Width
+            Form43b.DefInstance.Text = filename & " " & Str(Form43b.DefInstance.Image1.Image.Width) & "×" & Str(Form43b.DefInstance.Image1.Image.Height) & " 　　" & Zoom & "%"
             Form43b.DefInstance.Focus()
         End If
 	End Sub
@@ -300,7 +297,6 @@ ErrorHandler:
 	'KAMEI CALL BY MENUE 51
 
 	Public Sub KAMEI51()
-		Dim Fasi As Short
 		Dim k1 As String
 		Dim k2 As String
 		Dim k3 As String
@@ -313,8 +309,7 @@ ErrorHandler:
 		Dim knumF As Short
 		Dim KSB3 As String
 		Dim i As Short
-		Fasi = Dmax
-		For i = 1 To Fasi
+		For i = 1 To Dmax
 			ListSD1(i) = ""
 			ListSD2(i) = ""
 			ListSD3(i) = ""
@@ -403,10 +398,7 @@ ntifn51:
 	'Kensaku1
 	Public Sub KENSAKU(ByVal Fasi As Short)
 		Dim k1 As String
-		Dim k As Short
 		Dim Ksub As Short
-		Dim kj As Short
-		Dim SB(20) As Object
 		Dim i As Short
 		Dim kominum As Short
 		Dim knum As Short
@@ -706,12 +698,8 @@ ntifn51:
 	'CALL BY MENUE 41  KENSAKU1
 
 	Public Sub KENSAKU1(ByVal Fasi As Short)
-		Dim k1 As String
-		Dim k2 As String
-		Dim k5 As String
 		Dim k As Short
 		Dim SB(21) As Object
-		Dim ZZZ As String
 		GF1 = Fasi
 		Form41.DefInstance.List1.Items.Clear()
 		If KnumH = 0 Then
@@ -725,8 +713,7 @@ ntifn51:
 
 		' A choice of 0 (nothing chosen) is shown as Komoku entry 9.
 		For k = 1 To 20
-			ZZZ = Mid(TR, k, 1)
-			SB(k) = Val(ZZZ)
+			SB(k) = Val(Mid(TR, k, 1))
 			If SB(k) = 0 Then
 				SB(k) = 9
 			End If
@@ -747,7 +734,7 @@ ntifn51:
 	Public Sub KENSAKU1A(ByVal Fasi As Short)
 		Dim k2 As String
 		Dim SB(Dmax + 1) As Object
-        Dim i As Short, KSB As Short, k1 As String, k5 As String, SBsub, k0 As Short, k As String
+        Dim i As Short, KSB As Short, k1 As String, k0 As Short, k As String
 		For i = 1 To Dmax
 			SB(i) = ""
 		Next i
@@ -827,23 +814,22 @@ nextksearch22:
 
 	Public Sub KensakuG1(ByVal Fasi As Short)
         On Error GoTo ErrorHandler
-        Dim Gform As New Form45
-        Dim gsankODR As Short
+        Dim i As Short
         Dim GB11 As String
 
-        For gsankODR = 1 To Dmax
-            ListGSD1(gsankODR) = ""
-            ListGSD2(gsankODR) = ""
-            ListGSD3(gsankODR) = ""
-        Next gsankODR
+        For i = 1 To Dmax
+            ListGSD1(i) = ""
+            ListGSD2(i) = ""
+            ListGSD3(i) = ""
+        Next i
         GSB2 = 1 '画像中の写真番号
         ' Copies the current result so the photo view keeps it while a new search overwrites
         ' ListSD*.
-        For gsankODR = 1 To Dmax
-            ListGSD1(gsankODR) = ListSD1(gsankODR)
-            ListGSD2(gsankODR) = ListSD2(gsankODR)
-            ListGSD3(gsankODR) = ListSD3(gsankODR)
-        Next gsankODR
+        For i = 1 To Dmax
+            ListGSD1(i) = ListSD1(i)
+            ListGSD2(i) = ListSD2(i)
+            ListGSD3(i) = ListSD3(i)
+        Next i
 
         KGnumH = KnumH
 
@@ -951,16 +937,16 @@ ErrorHandler:
 		' dialog title.
 		KGCheck = 0
 		If KnumH = 0 Then
-			Dim FZZ As String
+			Dim Ftitle As String
 			Select Case Fasi
 				Case 1
-					FZZ = "ファジィー図示検索"
+					Ftitle = "ファジィー図示検索"
 				Case 2
-					FZZ = "ＡＩ図示検索"
+					Ftitle = "ＡＩ図示検索"
 				Case Else
-					FZZ = "図示検索"
+					Ftitle = "図示検索"
 			End Select
-			MessageBox.Show("該当するものはありません", FZZ, MessageBoxButtons.OK)
+			MessageBox.Show("該当するものはありません", Ftitle, MessageBoxButtons.OK)
 			KGCheck = 1
 		End If
 	End Function
@@ -969,7 +955,6 @@ ErrorHandler:
 	Public Sub KoHyo(ByVal men As Short)
 		Dim SBMS1 As String
 		Dim SBkn1 As Short
-		Dim SBksn2 As Short
 		Dim SBsn3 As Short
 		Dim i As Short
 		Dim HTMnum, HNUM As Short
@@ -1057,7 +1042,6 @@ ErrorHandler:
     Public Sub MAIN()
         Dim Iname As Short
         Dim SB0 As Short
-        Dim Ksb As Short
         Dim kamei1 As Short
         Dim kamei2 As Short
         TR = "00000000000000000000"
@@ -1092,7 +1076,7 @@ ErrorHandler:
             Chk(kome) = False
         Next kome
 
-        Dim count, kamei As Short
+        Dim kamei As Short
 
         Try
             If Command() = "" Then
@@ -1139,7 +1123,7 @@ ErrorHandler:
             ' Inside Catch, Err holds the caught exception. Error 53 means the file was not found.
             Select Case Err.Number
                 Case 53  '53=ファイルがない
-                    MessageBox.Show("データファイルがみつかりません" & Chr(13) & "ｵﾌﾟｼｮﾝでﾃﾞｰﾀﾌｧｲﾙ（sedat.txt）を選択して下さい", "エラーメッセージ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                    MessageBox.Show("データファイルがみつかりません" & vbCr & "ｵﾌﾟｼｮﾝでﾃﾞｰﾀﾌｧｲﾙ（sedat.txt）を選択して下さい", "エラーメッセージ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Case Else
                     MessageBox.Show("エラー番号" & Str(Err.Number) & "のエラーです", "エラーメッセージ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End Select
@@ -1183,7 +1167,7 @@ ErrorHandler:
             ' in the same order.
             FileOpen(filenum, SPRP & "seoption.txt", OpenMode.Input)
             kamei = 1
-            While (Not EOF(1))
+            While (Not EOF(filenum))
                 Input(filenum, SDop1(kamei))
                 Input(filenum, SDop3(kamei))
                 Input(filenum, SDop4(kamei))
@@ -1243,8 +1227,8 @@ ErrorHandler:
     'SE21 TokumeiA
     Public Sub PfontTL()
         ' CDbl raises an exception on text that isn't a number.
-        Form42PB.DefInstance.Picture3.Left = Val(CStr(CDbl(Form42PB.DefInstance.Text14.Text)))
-        Form42PB.DefInstance.Picture3.Top = Val(CStr(CDbl(Form42PB.DefInstance.Text15.Text)))
+        Form42PB.DefInstance.Picture3.Left = CDbl(Form42PB.DefInstance.Text14.Text)
+        Form42PB.DefInstance.Picture3.Top = CDbl(Form42PB.DefInstance.Text15.Text)
     End Sub
 
     'SE2106 TokumeiB
@@ -1255,18 +1239,12 @@ ErrorHandler:
         Dim IYP1 As Single
         Dim IXP2 As Single
         Dim IYP2 As Single
-        Dim IXS2 As Single
-        Dim IYS2 As Single
-        Dim TSX1 As Single
-        Dim TSY1 As Single
         IXS1 = Val(Form42PB.DefInstance.Text1.Text)
         IYS1 = Val(Form42PB.DefInstance.Text6.Text)
         IXP1 = Val(Form42PB.DefInstance.Text2.Text)
         IYP1 = Val(Form42PB.DefInstance.Text7.Text)
         IXP2 = Val(Form42PB.DefInstance.Text3.Text)
         IYP2 = Val(Form42PB.DefInstance.Text8.Text)
-        TSX1 = Val(Form42PB.DefInstance.Text14.Text)
-        TSY1 = Val(Form42PB.DefInstance.Text15.Text)
 
         Form42PB.DefInstance.Image1.Left = IXP1
         Form42PB.DefInstance.Image1.Top = IXP2
@@ -1299,11 +1277,9 @@ ErrorHandler:
 
 	'KAMEI CALL BY MENU 42　画面表示
 	Public Sub PTname()
-		Dim SBRX As Short
 		Dim SB7X(11) As String
 		Dim SBMS1 As String
 		Dim SBkn1 As Short
-		Dim SBksn2 As Short
 		Dim SBsn3 As Short
 		Dim i As Short
 		Dim HTMnum, HNUM As Short
@@ -1445,17 +1421,17 @@ errc:
         Dim k1 As String
         Dim k2 As String
         Dim k3 As String
-        Dim ksub, ksubd, knumdl, tna1, tna2, k As Short
+        Dim ksubd, knumdl, tna1, tna2, k As Short
         Dim k5 As Integer
-        Dim Komoku5 As String
+        Dim SnameFile As String
         Dim SB1(2001), sb2(2001)
         ' Synonym file: SNAMEDAT.TXT under SPRP, or else SNAME.DAT in the working directory. Each
         ' record is a synonym followed by a species name. If neither file exists, no synonyms are
         ' searched.
-        Komoku5 = SPRP & "SNAMEDAT.TXT"
-        If ExistFile(Komoku5) = 0 Then
-            Komoku5 = "SNAME.DAT"
-            If ExistFile(Komoku5) = 0 Then
+        SnameFile = SPRP & "SNAMEDAT.TXT"
+        If ExistFile(SnameFile) = 0 Then
+            SnameFile = "SNAME.DAT"
+            If ExistFile(SnameFile) = 0 Then
                 GZ = 0
                 GoTo ntifnt53
 
@@ -1463,7 +1439,7 @@ errc:
         End If
         k = 1
         k5 = FreeFile()
-        FileOpen(k5, Komoku5, OpenMode.Input)
+        FileOpen(k5, SnameFile, OpenMode.Input)
         While Not EOF(k5)
             Input(k5, SB1(k))
             Input(k5, sb2(k))
@@ -1536,7 +1512,6 @@ ntifnt53:
                             Exit For
                         End If
                     Next tna1
-                    tna1 = 1
                 End If
             Loop
 
@@ -1563,7 +1538,6 @@ ntifnt53:
                             Loop
                         End If
                     Next tna1
-                    tna1 = 1
                 End If
             Loop
         End If
@@ -1618,20 +1592,19 @@ ntifnt53:
     End Sub
     Public Sub KSname()
         Dim k As Short
-        Dim komoku1, komoku2 As Short
-        Dim Komoku5 As String
+        Dim SnameFile As String
         Dim tna1, tna2, NZ1, NZ, knumdl, ksubd, ksub As Short
         Dim SB1(2001), sb2(2001)
-        Komoku5 = SPRP & "SNAME.DAT"
-        If ExistFile(Komoku5) = 0 Then
-            Komoku5 = "SNAME.DAT"
-            If ExistFile(Komoku5) = 0 Then
+        SnameFile = SPRP & "SNAME.DAT"
+        If ExistFile(SnameFile) = 0 Then
+            SnameFile = "SNAME.DAT"
+            If ExistFile(SnameFile) = 0 Then
                 NZ1 = 0
                 GoTo ntifnt62
             End If
         End If
         k = 1
-        FileOpen(1, Komoku5, OpenMode.Input)
+        FileOpen(1, SnameFile, OpenMode.Input)
         While Not EOF(1)
             Input(1, SB1(k))
             Input(1, sb2(k))
@@ -1663,7 +1636,6 @@ ntifnt62:
                         Exit For
                     End If
                 Next tna1
-                tna1 = 1
             End If
         Loop
         ksub = 0
@@ -1685,7 +1657,6 @@ ntifnt62:
                         Loop
                     End If
                 Next tna1
-                tna1 = 1
             End If
         Loop
         ' KENSAKU resets and recounts KnumH after calling this.
@@ -1693,37 +1664,34 @@ ntifnt62:
 
     End Sub
     Public Sub Qpic(ByVal Tname As String)
-        Dim i, HxR As Object
-        Dim k1 As String
+        Dim iw, ih As Integer
         Dim VW As Integer
-        Dim VH As Integer
-        Dim VL As String
-        Dim kamei1 As String
-        Dim kamei11 As Integer
+        Dim Qname As String
+        Dim Zoom As Integer
 
         VW = Form43.DefInstance.Width
 
         ' QCheck stays True while the Q image is loading and is cleared once it is shown.
         QCheck = True
-        kamei1 = "Q" & Tname
+        Qname = "Q" & Tname
         ' The Q image is "Q" plus the name, tried as JPG, JPEG, GIF, BMP, first in the working
         ' directory and then under SPRP.
-        If ExistFile(kamei1 & ".JPG") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(kamei1 & ".JPG")
-        ElseIf ExistFile(kamei1 & ".JPEG") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(kamei1 & ".JPEG")
-        ElseIf ExistFile(kamei1 & ".GIF") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(kamei1 & ".GIF")
-        ElseIf ExistFile(kamei1 & ".BMP") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(kamei1 & ".BMP")
-        ElseIf ExistFile(SPRP & kamei1 & ".JPG") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & kamei1 & ".JPG")
-        ElseIf ExistFile(SPRP & kamei1 & ".JPEG") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & kamei1 & ".JPEG")
-        ElseIf ExistFile(SPRP & kamei1 & ".GIF") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & kamei1 & ".GIF")
-        ElseIf ExistFile(SPRP & kamei1 & ".BMP") = True Then
-            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & kamei1 & ".BMP")
+        If ExistFile(Qname & ".JPG") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Qname & ".JPG")
+        ElseIf ExistFile(Qname & ".JPEG") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Qname & ".JPEG")
+        ElseIf ExistFile(Qname & ".GIF") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Qname & ".GIF")
+        ElseIf ExistFile(Qname & ".BMP") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(Qname & ".BMP")
+        ElseIf ExistFile(SPRP & Qname & ".JPG") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & Qname & ".JPG")
+        ElseIf ExistFile(SPRP & Qname & ".JPEG") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & Qname & ".JPEG")
+        ElseIf ExistFile(SPRP & Qname & ".GIF") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & Qname & ".GIF")
+        ElseIf ExistFile(SPRP & Qname & ".BMP") = True Then
+            Form43.DefInstance.Image1.Image = System.Drawing.Bitmap.FromFile(SPRP & Qname & ".BMP")
         Else
             System.Windows.Forms.Cursor.Current = Cursors.Default
             System.Windows.Forms.MessageBox.Show("Q画像ファイルがありません", "ＵＰ画像", MessageBoxButtons.OK)
@@ -1731,16 +1699,16 @@ ntifnt62:
         End If
         Form43.DefInstance.Show()
         If Form43.DefInstance.Visible = True Then
-            i = Form43.DefInstance.Image1.Image.Width
-            HxR = Form43.DefInstance.Image1.Image.Height
+            iw = Form43.DefInstance.Image1.Image.Width
+            ih = Form43.DefInstance.Image1.Image.Height
             Form43.DefInstance.Image1.SizeMode = PictureBoxSizeMode.Zoom
             ' The image box fills the window width less 16 and keeps the aspect ratio. Example:
             ' width 816 and a 1600×1200 image give a box of 800×600. The window is resized only in
-            ' the normal state (WindowState 0).
+            ' the normal state.
             Form43.DefInstance.Image1.Width = VW - 16
-            Form43.DefInstance.Image1.Height = (VW - 16) * HxR / i
+            Form43.DefInstance.Image1.Height = (VW - 16) * ih / iw
             Form43.DefInstance.Show()
-            If Form43.DefInstance.WindowState = 0 Then
+            If Form43.DefInstance.WindowState = FormWindowState.Normal Then
                 Form43.DefInstance.Width = Form43.DefInstance.Image1.Width + 16
                 Form43.DefInstance.Height = Form43.DefInstance.Image1.Height + 39
             End If
@@ -1751,8 +1719,8 @@ ntifnt62:
             Form43.DefInstance.Image1.SizeMode = PictureBoxSizeMode.Zoom
         End If
         System.Windows.Forms.Cursor.Current = Cursors.Default
-        kamei11 = 100 * Form43.DefInstance.Image1.Width / Form43.DefInstance.Image1.Image.Width
-        Form43.DefInstance.Text = Tname & Str(Form43.DefInstance.Image1.Image.Width) & "×" & Str(Form43.DefInstance.Image1.Image.Height) & " 　　" & kamei11 & "%"
+        Zoom = 100 * Form43.DefInstance.Image1.Width / Form43.DefInstance.Image1.Image.Width
+        Form43.DefInstance.Text = Tname & Str(Form43.DefInstance.Image1.Image.Width) & "×" & Str(Form43.DefInstance.Image1.Image.Height) & " 　　" & Zoom & "%"
         QCheck = False
         Form43.DefInstance.Focus()
     End Sub
