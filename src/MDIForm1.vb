@@ -216,12 +216,8 @@ Friend Class MDIForm1
     ''' WinHelp. HELP_QUIT only ends help sessions and has no effect on whether the form closes.
     ''' </summary>
     Private Sub MDIForm1_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Cancel is copied out and written back unchanged. The form still closes or stays open as
-        ' earlier handlers decided, and this handler does not cancel the close itself.
-        Dim Cancel As Short = eventArgs.Cancel
         WinHelp(0, "SE1.HLP", HELP_QUIT, 0)
         WinHelp(0, "WinHelp", HELP_QUIT, 0)
-133:    eventArgs.Cancel = Cancel
     End Sub
 
     ''' <summary>
@@ -232,8 +228,6 @@ Friend Class MDIForm1
     ''' name.
     ''' </summary>
     Public Sub MENU11_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU11.Click
-        Dim j As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -327,7 +321,6 @@ Friend Class MDIForm1
     ''' Same sequence as MENU11_Click for category 2: Komoku(2, 0), GSB11(2) and S2.GIF or S2.jpg.
     ''' </summary>
     Public Sub MENU12_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU12.Click
-        Dim j As Short
 1:      On Error GoTo 75
 2:      GF1 = True
 3:      Cursor.Current = Cursors.WaitCursor
@@ -417,7 +410,6 @@ Friend Class MDIForm1
     ''' Same sequence as MENU11_Click for category 3: Komoku(3, 0), GSB11(3) and S3.GIF or S3.jpg.
     ''' </summary>
     Public Sub MENU13_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU13.Click
-        Dim j As Short
 1:      On Error GoTo 75
 2:      GF1 = True
 3:      Cursor.Current = Cursors.WaitCursor
@@ -506,8 +498,6 @@ Friend Class MDIForm1
     ''' Same sequence as MENU11_Click for category 4: Komoku(4, 0), GSB11(4) and S4.GIF or S4.jpg.
     ''' </summary>
     Public Sub MENU14_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU14.Click
-        Dim j As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -599,8 +589,6 @@ Friend Class MDIForm1
     ''' file.
     ''' </summary>
     Public Sub MENU15_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU15.Click
-        Dim j As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -690,8 +678,6 @@ Friend Class MDIForm1
     ''' S7.jpg.
     ''' </summary>
     Private Sub MENU17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu17.Click
-        Dim i As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -781,8 +767,6 @@ Friend Class MDIForm1
     ''' S8.jpg.
     ''' </summary>
     Private Sub MENU18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu18.Click
-        Dim j As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -875,8 +859,6 @@ Friend Class MDIForm1
     ''' S9.jpg.
     ''' </summary>
     Private Sub MENU19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu19.Click
-        Dim j As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -969,8 +951,6 @@ Friend Class MDIForm1
     ''' S10.GIF or S10.jpg. The file name has two digits, unlike S1 to S9.
     ''' </summary>
     Private Sub MENU1a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu1a.Click
-        Dim j As Short
-
 1:      On Error GoTo 75
 
 2:      GF1 = True
@@ -1064,7 +1044,6 @@ Friend Class MDIForm1
     ''' fuzzy and 2 for AI, passed to KENSAKU and KENSAKU1 and stored in GF1.
     ''' </summary>
     Public Sub MENU41_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU41.Click
-        Dim i As Short
 1:      Cursor.Current = Cursors.WaitCursor
 2:      Form41.DefInstance.Label31.Text = ""
 3:      Form41.DefInstance.Label32.Text = ""
@@ -1087,7 +1066,6 @@ Friend Class MDIForm1
 20:     Form41.DefInstance.Command8.Text = Komoku(8, 0)
 21:     Form41.DefInstance.Command9.Text = Komoku(9, 0)
 22:     Form41.DefInstance.Command10.Text = Komoku(10, 0)
-23:     i = Che11
 24:     If KomokuMax < 10 Then
 25:         Form41.DefInstance.Label40.Visible = False
 26:         Form41.DefInstance.Command10.Visible = False
@@ -1139,7 +1117,6 @@ Friend Class MDIForm1
     ''' cleared after the hiding step instead of before it, which gives the same result.
     ''' </summary>
     Public Sub MENU42_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU42.Click
-        Dim i As Short
         Cursor.Current = Cursors.WaitCursor
 2:      Form41.DefInstance.Label31.Text = ""
 3:      Form41.DefInstance.Label32.Text = ""
@@ -1161,7 +1138,6 @@ Friend Class MDIForm1
 20:     Form41.DefInstance.Command8.Text = Komoku(8, 0)
 21:     Form41.DefInstance.Command9.Text = Komoku(9, 0)
 22:     Form41.DefInstance.Command10.Text = Komoku(10, 0)
-23:     i = Che11
 24:     If KomokuMax < 10 Then
 25:         Form41.DefInstance.Label40.Visible = False
 26:         Form41.DefInstance.Command10.Visible = False
@@ -1212,7 +1188,6 @@ Friend Class MDIForm1
     ''' Fuzzy search. It does the same steps as MENU41_Click with mode 1 and the title ﾌｧｼﾞｨ－検索.
     ''' </summary>
     Public Sub MENU43_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU43.Click
-        Dim i As Short
 77:     Cursor.Current = Cursors.WaitCursor
 79:     Form41.DefInstance.Label31.Text = ""
 81:     Form41.DefInstance.Label32.Text = ""
@@ -1234,7 +1209,6 @@ Friend Class MDIForm1
 113:     Form41.DefInstance.Command8.Text = Komoku(8, 0)
 115:     Form41.DefInstance.Command9.Text = Komoku(9, 0)
 117:     Form41.DefInstance.Command10.Text = Komoku(10, 0)
-119:     i = Che11
 121:     If KomokuMax < 10 Then
 123:         Form41.DefInstance.Label40.Visible = False
 125:         Form41.DefInstance.Command10.Visible = False
@@ -1295,7 +1269,7 @@ Friend Class MDIForm1
 211:     GSB2 = 1
 213:     GF2 = False
 214:     KENSAKU(0)
-215:     Dim Snum, Ss As Short
+215:     Dim Ss As Short
 216:     Ss = KGCheck(0)
 217:     Form45.DefInstance.Command1.Visible = True
 218:     Form45.DefInstance.Command2.Visible = False
@@ -1341,7 +1315,7 @@ Friend Class MDIForm1
 263:         Form45.DefInstance.Label5.Visible = True
 265:         Form45.DefInstance.Label6.Visible = True
 267:     End If
-269:     If CShort(KGCheck(2)) <> 1 Then
+269:     If KGCheck(2) <> 1 Then
 271:         If GSB2 > (KnumH - 1) \ 3 Then Form45.DefInstance.Command1.Visible = False
 273:         Dim tyo As String
 275:         tyo = "ＡＩ図示検索"
@@ -1365,7 +1339,6 @@ Friend Class MDIForm1
 303:     GF2 = 1    '図示検索
 305:     GSB2 = 1
 307:     KENSAKU(1)
-308:     Dim Snum As Short
 309:     Dim Ss As Short
 311:     Ss = KGCheck(1)
 313:     Form45.DefInstance.Command1.Visible = True
@@ -1402,11 +1375,11 @@ Friend Class MDIForm1
         ' Cancel leaves every condition as it was.
         Dim Res As DialogResult = MessageBox.Show("      検索条件を初期化します", "検索条件解除", MessageBoxButtons.OKCancel)
 356:     If Res = System.Windows.Forms.DialogResult.OK Then
-347:     GB2 = 0
-349:     For i = 1 To Dmax
-351:         SDop5(i) = 0
-353:         SDop6(i) = 0
-355:     Next i
+347:         GB2 = 0
+349:         For i = 1 To Dmax
+351:             SDop5(i) = 0
+353:             SDop6(i) = 0
+355:         Next i
 
 357:         TR = "00000000000000000000"
 358:         For j = 1 To 20
@@ -1591,7 +1564,6 @@ Friend Class MDIForm1
     ''' Same sequence as MENU11_Click for category 6: Komoku(6, 0), GSB11(6) and S6.GIF or S6.jpg.
     ''' </summary>
     Private Sub MENU16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU16.Click
-        Dim j As Short
 1:      On Error GoTo 75
 2:      GF1 = True
 3:      Cursor.Current = Cursors.WaitCursor
