@@ -214,8 +214,8 @@ Friend Class Form11
 	
 	Private Sub Image1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Image1.MouseDown
 
-        ' MouseButtons.Left is &H100000, so Button is 1 for left and 2 for right.
-        Dim Button As Short = eventArgs.Button \ &H100000
+        ' Button is 1 for left and 2 for right (MouseButtons.Right is twice MouseButtons.Left).
+        Dim Button As Short = eventArgs.Button \ MouseButtons.Left
         Dim X As Single = eventArgs.X
         Dim Y As Single = eventArgs.Y
 
@@ -256,7 +256,7 @@ Friend Class Form11
     End Sub
 	
 	Private Sub Image1_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Image1.MouseUp
-        Dim Button As Short = eventArgs.Button \ &H100000
+        Dim Button As Short = eventArgs.Button \ MouseButtons.Left
         Dim X As Single = eventArgs.X
         Dim Y As Single = eventArgs.Y
         ' Pictures 1 to 3 always select; 4 to 8 only when GSB1 reaches that number.
